@@ -269,7 +269,7 @@ Partial Public Class FrmJBOX
             ComboBoxVD.Enabled = True
             ValDivButton.Visible = True
             ' Index 8 is the "All" entry. ComboBoxCh_SelectedIndexChanged shows indexes 0 to 7 as
-            ' channel index + 2.
+            ' channels 1 to 8.
             ComboBoxCh.SelectedIndex = 8
             If Lingua = 0 Then
                 NumOfChan.Text = "Number of Channel: " & Str(NumCanali)
@@ -501,10 +501,10 @@ Partial Public Class FrmJBOX
     End Sub
 
     ' Funzione per vedere i tipi di Canali 
-    Private Sub ComboBoxCh_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ComboBoxCh_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxCh.SelectedIndexChanged
         Try
             If ComboBoxCh.SelectedIndex <> 8 Then
-                LabelChan.Text = "Channel: " & Str(ComboBoxCh.SelectedIndex + 2)
+                LabelChan.Text = "Channel: " & Str(ComboBoxCh.SelectedIndex + 1)
             Else
                 LabelChan.Text = "Channel: All"
             End If

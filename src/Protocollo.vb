@@ -1,6 +1,3 @@
-Imports System.IO.Ports
-Imports System.Globalization
-
 ' Scambi con la scheda JBOX.
 ' Every request is STX & command & data & EOT. Every reply is one leading byte (STX), ACK (6) or
 ' NAK (21) in its second byte, data and EOT. Numbers travel as hex, two characters a byte, low byte

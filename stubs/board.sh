@@ -24,6 +24,9 @@ exe="$root/stubs/Board/bin/Debug/net48/Board.exe"
 app="$root/src/bin/Debug/net48"
 [ -f "$exe" ] || dotnet build -v q "$root/stubs/Board/Board.vbproj" >/dev/null
 [ -f "$app/ConfiguratoreJBOX.exe" ] || dotnet build -v q "$root/src/ConfiguratoreJBOX.vbproj" >/dev/null
+# the external programmer's stand-in goes beside the program, where FrmJBOX starts it
+[ -f "$app/programmer.exe" ] || { dotnet build -v q "$root/stubs/Programmer/Programmer.vbproj" >/dev/null &&
+  cp "$root/stubs/Programmer/bin/Debug/net48/programmer.exe" "$app/"; }
 [ -f "$dir/signals.txt" ] || echo "0 0 0 0 0 0 0 0" > "$dir/signals.txt"
 socat pty,raw,echo=0,link="$dir/board" pty,raw,echo=0,link="$dir/port" &
 for _ in $(seq 50); do [ -e "$dir/board" ] && [ -e "$dir/port" ] && break; sleep 0.1; done

@@ -4,8 +4,6 @@
 ' flash is flash.txt in the same folder, loaded at start. After B0 it is in boot mode and answers
 ' the boot loader's text lines (ERASE, PROGR, VERIF, END and S-records) until END.
 ' Usage: mono Board.exe <pseudo-terminal> <version, e.g. PDT415 or P35001-012> <folder>
-Imports System.Globalization
-Imports System.Text
 
 Module Board
     Private ReadOnly Divisioni() As Double = {0.0001, 0.0002, 0.0005, 0.001, 0.002, 0.005, 0.01, 0.02, 0.05, 0.1, 0.2, 0.5, 1, 2, 5, 10, 20, 50}
@@ -26,7 +24,8 @@ Module Board
         FileSegnali = Path.Combine(args(2), "signals.txt")
         Flash = Stato.Leggi(FileFlash)
         Lavoro = Flash.Copia()
-        Using porta As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        Using porta As New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1),
+              uscita As New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
             Dim ricevuto As New StringBuilder
             Do
                 Dim b = porta.ReadByte()
@@ -51,8 +50,8 @@ Module Board
                 End If
                 If risposta IsNot Nothing Then
                     Dim dati = Latino.GetBytes(risposta)
-                    porta.Write(dati, 0, dati.Length)
-                    porta.Flush()
+                    uscita.Write(dati, 0, dati.Length)
+                    uscita.Flush()
                 End If
             Loop
         End Using

@@ -1,5 +1,4 @@
 ' Stand-in for the JBOX load-cell board: its settings and calibration, what its flash holds.
-Imports System.Globalization
 
 Public Class Stato
     Public Canali As Integer = 4

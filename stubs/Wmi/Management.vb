@@ -1,8 +1,6 @@
 ' Stand-in for Windows' WMI (System.Management), which Mono does not implement: only the members
 ' that FrmJBOX's USB device watch uses. The watcher polls the USB device list in /sys/bus/usb/devices
 ' every WithinInterval and reports the entries that came or went.
-Imports System.IO
-Imports System.Threading
 
 Namespace System.Management
 
