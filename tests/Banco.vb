@@ -1,0 +1,157 @@
+' Test bench: the board stand-in on a pseudo-terminal pair, and a UI thread for each test on which the
+' program's forms run as a user drives them, with message boxes and file dialogs answered.
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public NotInheritable Class Scheda
+    Implements IDisposable
+
+    Public ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "jbox-test-" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly Processi As New List(Of Process)
+
+    ' A board of that version, with its flash written first when given; none with senzaScheda.
+    Public Sub New(Optional versione As String = "PDT415", Optional flash As Board.Stato = Nothing, Optional senzaScheda As Boolean = False)
+        Directory.CreateDirectory(Cartella)
+        If flash IsNot Nothing Then flash.Scrivi(Path.Combine(Cartella, "flash.txt"))
+        Avvia("socat", $"pty,raw,echo=0,link={Cartella}/board pty,raw,echo=0,link={Porta}")
+        Dim limite = Date.Now.AddSeconds(5)
+        While Not (File.Exists(Porta) And File.Exists(Cartella & "/board")) And Date.Now < limite
+            Thread.Sleep(50)
+        End While
+        If Not senzaScheda Then Avvia("mono", $"""{Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Board.exe")}"" {Cartella}/board {versione} {Cartella}")
+    End Sub
+
+    Private Sub Avvia(programma As String, argomenti As String)
+        Processi.Add(Process.Start(New ProcessStartInfo(programma, argomenti) With {.UseShellExecute = False}))
+    End Sub
+
+    Public ReadOnly Property Porta As String
+        Get
+            Return Cartella & "/port"
+        End Get
+    End Property
+
+    ' Input signal of each channel in mV/V.
+    Public Sub Segnali(ParamArray mVV() As Double)
+        File.WriteAllText(Path.Combine(Cartella, "signals.txt"), String.Join(" ", mVV.Select(Function(v) v.ToString(Globalization.CultureInfo.InvariantCulture))))
+    End Sub
+
+    Public Function Flash() As Board.Stato
+        Return Board.Stato.Leggi(Path.Combine(Cartella, "flash.txt"))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each p In Processi
+            If Not p.HasExited Then p.Kill()
+            p.WaitForExit()
+        Next
+        Directory.Delete(Cartella, True)
+    End Sub
+End Class
+
+Public Module Banco
+    ' Texts of the message boxes shown, in order; the answer to the next file dialog.
+    Public Messaggi As New List(Of String)
+    Public FileScelto As String
+
+    Friend ReadOnly Property Forms As Global.Configuratore_JBOX.My.MyProject.MyForms
+        Get
+            Return Global.Configuratore_JBOX.My.MyProject.Forms
+        End Get
+    End Property
+
+    ' Runs the steps on a new UI thread, whose forms are closed at the end.
+    Public Sub Esegui(passi As Action)
+        Dim errore As ExceptionDispatchInfo = Nothing
+        Dim filo As New Thread(
+            Sub()
+                Messaggi.Clear()
+                Dim risponditore As New System.Windows.Forms.Timer With {.Interval = 50}
+                AddHandler risponditore.Tick, AddressOf Rispondi
+                risponditore.Start()
+                Try
+                    passi()
+                Catch ex As Exception
+                    errore = ExceptionDispatchInfo.Capture(ex)
+                End Try
+                risponditore.Stop()
+                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                    f.Dispose()
+                Next
+            End Sub)
+        filo.SetApartmentState(ApartmentState.STA)
+        filo.Start()
+        filo.Join()
+        If errore IsNot Nothing Then errore.Throw()
+    End Sub
+
+    Private Sub Rispondi(sender As Object, e As EventArgs)
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = DialogResult.Yes
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim dialogo = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FileDialog)
+                dialogo.FileName = FileScelto
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    Public Function Attendi(condizione As Func(Of Boolean), Optional secondi As Double = 20) As Boolean
+        Dim limite = Date.Now.AddSeconds(secondi)
+        While Not condizione() And Date.Now < limite
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+        Return condizione()
+    End Function
+
+    Public Sub Aspetta(condizione As Func(Of Boolean), Optional secondi As Double = 20)
+        Assert.True(Attendi(condizione, secondi), "condition not met in time")
+    End Sub
+
+    ' Starts as the program does on SelectCom, types the board's port and connects.
+    Public Function Connetti(scheda As Scheda) As FrmJBOX
+        Dim sel = Forms.SelectCom
+        sel.Show()
+        sel.ComboPorta.Text = scheda.Porta
+        sel.ConnectButton.PerformClick()
+        Dim f = Forms.FrmJBOX
+        Aspetta(Function() f.Visible And f.Peso1.Text <> "")
+        Return f
+    End Function
+
+    ' Enables the settings panel and shows one of its tab pages.
+    Public Sub Pannello(f As FrmJBOX, Optional pagina As TabPage = Nothing)
+        f.EnableButton.PerformClick()
+        If pagina IsNot Nothing Then f.TabTaratura.SelectedTab = pagina
+    End Sub
+
+    ' Opens a modal form and drives it from inside its modal loop.
+    Public Sub Modale(Of T As Form)(apri As Action, guida As Action(Of T))
+        Dim errore As ExceptionDispatchInfo = Nothing
+        Dim attesa As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler attesa.Tick,
+            Sub()
+                Dim modulo = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                If modulo Is Nothing Then Return
+                attesa.Stop()
+                Try
+                    guida(modulo)
+                Catch ex As Exception
+                    errore = ExceptionDispatchInfo.Capture(ex)
+                    modulo.Close()
+                End Try
+            End Sub
+        attesa.Start()
+        apri()
+        attesa.Stop()
+        If errore IsNot Nothing Then errore.Throw()
+    End Sub
+
+    ' Clicks a button that the program hides, as the service dialog's check does.
+    Public Sub Clic(pulsante As Button)
+        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pulsante, {EventArgs.Empty})
+    End Sub
+End Module
