@@ -53,6 +53,7 @@ Public Module Banco
     ' Texts of the message boxes shown, in order; the answer to the next file dialog.
     Public Messaggi As New List(Of String)
     Public FileScelto As String
+    Private Const Privato = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
 
     Friend ReadOnly Property Forms As Global.Configuratore_JBOX.My.MyProject.MyForms
         Get
@@ -88,12 +89,13 @@ Public Module Banco
     Private Sub Rispondi(sender As Object, e As EventArgs)
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             If f.GetType().Name = "MessageBoxForm" Then
-                Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                Messaggi.Add(CStr(f.GetType().GetField("msgbox_text", Privato).GetValue(f)))
                 f.DialogResult = DialogResult.Yes
             ElseIf f.GetType().Name = "DialogForm" Then
-                Dim dialogo = CType(f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), FileDialog)
-                dialogo.FileName = FileScelto
-                f.DialogResult = DialogResult.OK
+                ' Types the name and clicks Open / Save.
+                Dim dialogo = f.GetType().GetField("owner", Privato).GetValue(f)
+                CType(GetType(FileDialog).GetField("fileNameComboBox", Privato).GetValue(dialogo), ComboBox).Text = FileScelto
+                GetType(FileDialog).GetMethod("OnClickOpenSaveButton", Privato).Invoke(dialogo, {Nothing, EventArgs.Empty})
             End If
         Next
     End Sub
@@ -108,7 +110,7 @@ Public Module Banco
     End Function
 
     Public Sub Aspetta(condizione As Func(Of Boolean), Optional secondi As Double = 20)
-        Assert.True(Attendi(condizione, secondi), "condition not met in time")
+        Assert.True(Attendi(condizione, secondi), "condition not met in time; messages: " & String.Join(" | ", Messaggi))
     End Sub
 
     ' Starts as the program does on SelectCom, types the board's port and connects.
@@ -118,7 +120,7 @@ Public Module Banco
         sel.ComboPorta.Text = scheda.Porta
         sel.ConnectButton.PerformClick()
         Dim f = Forms.FrmJBOX
-        Aspetta(Function() f.Visible And f.Peso1.Text <> "")
+        Aspetta(Function() f.Visible And f.Peso1.Text <> "" And f.Peso1.Text <> TestoMsgErr)
         Return f
     End Function
 
@@ -150,8 +152,14 @@ Public Module Banco
         If errore IsNot Nothing Then errore.Throw()
     End Sub
 
+    ' Puts a file of the build beside the program that runs the tests, where the program looks for it.
+    Public Function Accanto(nome As String) As String
+        Accanto = Path.Combine(Application.StartupPath, nome)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nome), Accanto, True)
+    End Function
+
     ' Clicks a button that the program hides, as the service dialog's check does.
     Public Sub Clic(pulsante As Button)
-        GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pulsante, {EventArgs.Empty})
+        GetType(Button).GetMethod("OnClick", Privato).Invoke(pulsante, {EventArgs.Empty})
     End Sub
 End Module
