@@ -61,10 +61,23 @@ Public Module Banco
         End Get
     End Property
 
-    ' Runs the steps on a new UI thread, whose forms are closed at the end.
+    ' All tests run on one UI thread, in turn; each test's forms are closed at its end.
+    Private ReadOnly Lavori As New Concurrent.BlockingCollection(Of Action)
+    Private Filo As Thread
+
     Public Sub Esegui(passi As Action)
+        If Filo Is Nothing Then
+            Filo = New Thread(Sub()
+                                  For Each lavoro In Lavori.GetConsumingEnumerable()
+                                      lavoro()
+                                  Next
+                              End Sub) With {.IsBackground = True}
+            Filo.SetApartmentState(ApartmentState.STA)
+            Filo.Start()
+        End If
         Dim errore As ExceptionDispatchInfo = Nothing
-        Dim filo As New Thread(
+        Dim fatto As New ManualResetEventSlim
+        Lavori.Add(
             Sub()
                 Messaggi.Clear()
                 Dim risponditore As New System.Windows.Forms.Timer With {.Interval = 50}
@@ -75,14 +88,13 @@ Public Module Banco
                 Catch ex As Exception
                     errore = ExceptionDispatchInfo.Capture(ex)
                 End Try
-                risponditore.Stop()
+                risponditore.Dispose()
                 For Each f In Application.OpenForms.Cast(Of Form)().ToList()
                     f.Dispose()
                 Next
+                fatto.Set()
             End Sub)
-        filo.SetApartmentState(ApartmentState.STA)
-        filo.Start()
-        filo.Join()
+        fatto.Wait()
         If errore IsNot Nothing Then errore.Throw()
     End Sub
 
