@@ -3,6 +3,16 @@
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
+' Ends the UI thread after the last test, so that nothing is drawing when the test host exits.
+<CollectionDefinition("Interfaccia")>
+Public Class Interfaccia
+    Implements ICollectionFixture(Of Interfaccia), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Banco.Chiudi()
+    End Sub
+End Class
+
 Public NotInheritable Class Scheda
     Implements IDisposable
 
@@ -41,7 +51,8 @@ Public NotInheritable Class Scheda
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each p In Processi
+        ' The board first, then the pseudo-terminal pair it reads.
+        For Each p In Enumerable.Reverse(Processi)
             If Not p.HasExited Then p.Kill()
             p.WaitForExit()
         Next
@@ -96,6 +107,11 @@ Public Module Banco
             End Sub)
         fatto.Wait()
         If errore IsNot Nothing Then errore.Throw()
+    End Sub
+
+    Public Sub Chiudi()
+        Lavori.CompleteAdding()
+        If Filo IsNot Nothing Then Filo.Join()
     End Sub
 
     Private Sub Rispondi(sender As Object, e As EventArgs)

@@ -1,4 +1,5 @@
 ' The rules and error paths that the jobs rest on.
+<Collection("Interfaccia")>
 Public Class Errori
 
     <Fact>

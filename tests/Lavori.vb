@@ -1,4 +1,5 @@
 ' One test a job, each against the board stand-in, driving the program's own forms.
+<Collection("Interfaccia")>
 Public Class Lavori
 
     <Fact>

@@ -28,7 +28,12 @@ Module Board
               uscita As New FileStream(args(0), FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
             Dim ricevuto As New StringBuilder
             Do
-                Dim b = porta.ReadByte()
+                Dim b As Integer
+                Try
+                    b = porta.ReadByte()
+                Catch ex As IOException
+                    Exit Do ' the pseudo-terminal pair is gone
+                End Try
                 If b < 0 Then Threading.Thread.Sleep(10) : Continue Do
                 Dim risposta As String = Nothing
                 If Boot Then
