@@ -71,23 +71,16 @@ Module Protocollo
                         If Check_sum(Corpo) = Hex_To_Dec(Right(Dati, 2)) Then Return Corpo
                     End If
                 End If
-                If (Tentativi > 5) Then
-                    If Avvisa Then MsgBox(Testo_ErrCom, MsgBoxStyle.Critical)
-                    Variabili.flag_operazione = 0
-                    Return Nothing
-                End If
-                Tentativi += 1
-            Else ' non è aperta la porta
-                If (Tentativi > 5) Then
-                    If Avvisa Then MsgBox(Testo_ErrPort, MsgBoxStyle.Critical)
-                    Variabili.flag_operazione = 0
-                    Return Nothing
-                End If
-                Tentativi += 1
-                PortSerial.Open()
             End If
+            ' A timeout, a garbled reply or a closed port counts as a failed attempt.
+            If (Tentativi > 5) Then
+                If Avvisa Then MsgBox(If(PortSerial.IsOpen, Testo_ErrCom, Testo_ErrPort), MsgBoxStyle.Critical)
+                Variabili.flag_operazione = 0
+                Return Nothing
+            End If
+            Tentativi += 1
+            If PortSerial.IsOpen = False Then PortSerial.Open()
         Loop
-        Return Nothing
     End Function
 
     ' Hex di un numero, due caratteri per byte, byte basso per primo.
