@@ -301,13 +301,9 @@ Public Class Lavori
                        f.BootButton.PerformClick()
                        Aspetta(Function() f.IsDisposed And Forms.SelectCom.Visible, 30)
                    End Sub)
-            ' Only the programmer that the program started from this test process.
-            Dim cerca = Process.Start(New ProcessStartInfo("pgrep", "-P " & Process.GetCurrentProcess().Id & " -f programmer.exe") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim figli = cerca.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            ' Ends only the programmer that the program started from this test process; 0 when it found one.
+            Dim cerca = Process.Start(New ProcessStartInfo("pkill", "-P " & Process.GetCurrentProcess().Id & " -f programmer.exe") With {.UseShellExecute = False})
             cerca.WaitForExit()
-            For Each figlio In figli
-                Process.GetProcessById(CInt(figlio)).Kill()
-            Next
             File.Delete(programmatore)
             Assert.Equal(0, cerca.ExitCode)
         End Using
