@@ -106,7 +106,7 @@ Public Class Program
             Variabili.FileOpen = Nothing
 
             Me.OpenFile.FileName = ""
-            Me.OpenFile.InitialDirectory = AppDomain.CurrentDomain.Id
+            Me.OpenFile.InitialDirectory = Application.StartupPath
             Me.OpenFile.ShowDialog()
 
             Variabili.FileOpen = Me.OpenFile.FileName
@@ -245,7 +245,7 @@ Public Class Program
                         Else
 
                             If Fine_Programmazione(Me.SerialPort1, Me.Timer1) = True Then
-                                Me.Scritta.Text = Variabili.Testo_Completo
+                                Me.Scritta.Text = " "
                                 Me.Indirizzo.Text = Variabili.Testo_Indirizzo
 
                             Else
@@ -385,7 +385,7 @@ Public Class Program
             End While
 
         Catch ex As Exception
-
+            MsgBox(Variabili.Testo_ErrPort, MsgBoxStyle.Critical)
 
         End Try
 
@@ -452,7 +452,8 @@ Public Class Program
 
                     Catch ex As Exception
                         MsgBox(Variabili.Testo_ErrChiudi, MsgBoxStyle.Critical)
-
+                        Init_Programmazione = False
+                        Exit Function
                     End Try
 
 
@@ -502,7 +503,7 @@ Public Class Program
 
 
         Catch ex As Exception
-
+            MsgBox(Variabili.Testo_ErrPort, MsgBoxStyle.Critical)
 
         End Try
 
@@ -536,12 +537,12 @@ Rilegge:
                 Stringa = MyReader.ReadLine()
 
 
-                ' Lines of 126 characters or more are skipped and never sent. Shorter lines keep
-                ' index_s within Byte range.
+                ' Empty lines and lines of 126 characters or more are skipped and never sent.
+                ' Shorter lines keep index_s within Byte range.
                 index_s = 0
                 'Tolgo eventuali righe non conformi inserite manualmente
 
-                If Len((New String(Stringa))) < 126 Then
+                If Len((New String(Stringa))) < 126 And Len((New String(Stringa))) > 0 Then
                     ' ReadLine already strips the line break, so this copy normally takes the
                     ' whole line. CR LF is appended afterwards, before sending.
                     Do
@@ -869,7 +870,8 @@ Rilegge:
                             End If
 
                         Catch ex As Exception
-
+                            Fine_Programmazione = False
+                            Exit Function
                         End Try
 
                         ' Success means an ACK arrived within about 300 ms. Any exception inside
@@ -1000,7 +1002,9 @@ Rilegge:
                         End If
 
                     Catch ex As Exception
-
+                        MsgBox(Variabili.Testo_ErrChiudi, MsgBoxStyle.Critical)
+                        Init_Verify = False
+                        Exit Function
                     End Try
 
 
@@ -1047,7 +1051,7 @@ Rilegge:
 
 
         Catch ex As Exception
-
+            MsgBox(Variabili.Testo_ErrPort, MsgBoxStyle.Critical)
 
         End Try
     End Function

@@ -65,15 +65,20 @@ Public Class Errori
             Dim s19 = Path.Combine(s.Cartella, "firmware.s19")
             File.WriteAllLines(s19, {"S10B01000102030405060708C0", "S9030000FC"})
             Esegui(Sub()
-                       Dim f = Connetti(s)
-                       f.BootButton.PerformClick()
-                       Dim p = Forms.Program
-                       Aspetta(Function() p.Visible)
-                       FileScelto = s19
-                       p.OpenButton.PerformClick()
-                       p.ProgrButton.PerformClick()
-                       Assert.Contains(Testo_ErrProgr, Messaggi)
-                       Assert.NotEqual(Testo_Completo, p.Scritta.Text)
+                       For Each pulsante As Func(Of Program, Button) In {Function(x As Program) x.ProgrButton, Function(x As Program) x.ProgrVerButton}
+                           Messaggi.Clear()
+                           Dim f = Connetti(s)
+                           f.BootButton.PerformClick()
+                           Dim p = Forms.Program
+                           Aspetta(Function() p.Visible)
+                           FileScelto = s19
+                           p.OpenButton.PerformClick()
+                           pulsante(p).PerformClick()
+                           Assert.Contains(Testo_ErrProgr, Messaggi)
+                           Assert.NotEqual(Testo_Completo, p.Scritta.Text)
+                           p.ReturnButton.PerformClick()
+                           Aspetta(Function() p.IsDisposed And Forms.SelectCom.Visible)
+                       Next
                    End Sub)
         End Using
     End Sub
