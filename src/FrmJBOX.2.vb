@@ -158,7 +158,7 @@ Partial Public Class FrmJBOX
                     Compatibilita.Visible = True
                     ComboBoxCmp.Visible = True
                     SetPDT404.Visible = True
-                ElseIf String.Compare(PDT00, 0, P35004, 0, 4) = 0 Then
+                ElseIf String.Compare(PDT00, 0, P35004, 0, 6) = 0 Then
                     Variabili.Num_Release = 4
                     Compatibilita.Visible = True
                     ComboBoxCmp.Visible = True
@@ -259,6 +259,7 @@ Partial Public Class FrmJBOX
 
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Timer1.Start()
         End Try
     End Sub

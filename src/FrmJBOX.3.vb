@@ -10,12 +10,15 @@ Partial Public Class FrmJBOX
 
     Public Sub Set_Baud_Layer()
 
-        ' Program 11 shows the baud selector under any protocol. This branch leaves the format
-        ' controls as they were.
+        ' Program 11 shows the baud selector under any protocol. This branch hides the format
+        ' controls.
         If Protoc = 1 Or Protoc = 3 Or Num_Programma = 11 Then
             ComboBaud.Visible = True
             SetBaud.Visible = True
             Label17.Visible = True
+            Label15.Visible = False
+            SetFormat.Visible = False
+            ComboFormat.Visible = False
         ElseIf (Num_Programma = 35001) And (Protoc = 2) Then
             '-----------------
             ComboBaud.Visible = True
@@ -143,7 +146,7 @@ Partial Public Class FrmJBOX
             If Protoc = 1 And BaudCom2 > 2 Then
                 BaudCom2 = 0
             End If
-            If Protoc = 3 And BaudCom2 > 8 Then
+            If Protoc = 3 And BaudCom2 >= ComboBaud.Items.Count Then
                 BaudCom2 = 0
             End If
 

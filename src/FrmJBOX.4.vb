@@ -236,6 +236,7 @@ Partial Public Class FrmJBOX
                         SerialPort1.Close()
                         Timer1.Start()
                     Catch ex As Exception
+                        Timer1.Start()
                     End Try
 
 
@@ -585,7 +586,7 @@ Partial Public Class FrmJBOX
                         End If
                     Else
                         If Leggi_dati_imp(SerialPort1, Timer2) = True Then
-                            Indice_compat = Compatib_Read
+                            ComboBoxCmp.SelectedIndex = Compatib_Read
                         End If
                     End If
                     Timer2.Start()
@@ -674,6 +675,8 @@ Partial Public Class FrmJBOX
                                             val_div_Read = val_div
                                         Else
                                             MsgBox(Not_SetDiv, MsgBoxStyle.Critical, Testo_Load)
+                                            flag_operazione = 0
+                                            Timer1.Start()
                                             Exit Select
                                         End If
                                     End If
@@ -1054,8 +1057,9 @@ Partial Public Class FrmJBOX
             End Select
 
         Catch ex As Exception
-            ' Any exception not handled inside restarts polling, but flag_operazione is left as it
-            ' was. The same case therefore runs again on the next tick.
+            ' Any exception not handled inside ends the request, is shown, and restarts polling.
+            flag_operazione = 0
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             Timer1.Start()
         End Try
     End Sub

@@ -239,7 +239,7 @@ Partial Public Class FrmJBOX
                 FileClose()
             End If
         Catch ex As Exception
-
+            MsgBox(Testo_ErrFile, MsgBoxStyle.Information, "")
         End Try
 
 
@@ -275,8 +275,8 @@ Partial Public Class FrmJBOX
                 NumOfChan.Text = "Number of Channel: " & Str(NumCanali)
                 LabelChan.Text = "Channel: All"
             Else
-                NumOfChan.Text = "Liczba kanałów:    "
-                LabelChan.Text = "Kanał:  "
+                NumOfChan.Text = "Liczba kanałów:    " & Str(NumCanali)
+                LabelChan.Text = "Kanał:  Wszystkie"
             End If
 
             TabTaratura.Visible = True
@@ -545,14 +545,18 @@ Partial Public Class FrmJBOX
 
     ' Funzione che permette l'impostazione del leatenza da comunicazione seriale 
     Private Sub DelayButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DelayButton.Click
-        ' The text is converted implicitly, so a non-numeric entry throws here and the interval is
-        ' left unchanged.
-        Variabili.Delay_load = TextBox2.Text
-        ' Timer.Interval rejects values below 1, so 0 becomes 1 ms.
-        If (Delay_load = 0) Then
-            Delay_load = 1
-        End If
-        Timer1.Interval = Delay_load
+        ' The text is converted implicitly, so a non-numeric entry throws here. It is caught, and
+        ' the interval and Delay_load are left as they were.
+        Try
+            Variabili.Delay_load = TextBox2.Text
+            ' Timer.Interval rejects values below 1, so 0 becomes 1 ms and a negative value throws.
+            If (Delay_load = 0) Then
+                Delay_load = 1
+            End If
+            Timer1.Interval = Delay_load
+        Catch ex As Exception
+            Delay_load = Timer1.Interval
+        End Try
     End Sub
 
     Private Sub BootButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BootButton.Click
@@ -574,7 +578,7 @@ Partial Public Class FrmJBOX
             FileOpen = Nothing
             OpenFile.Filter = "File Testo|*.txt"
             OpenFile.FileName = ""
-            OpenFile.InitialDirectory = System.AppDomain.CurrentDomain.Id
+            OpenFile.InitialDirectory = Application.StartupPath
             OpenFile.ShowDialog()
             Variabili.FileOpen = OpenFile.FileName
             If FileOpen <> vbNullString Then

@@ -38,6 +38,12 @@ Public Class Lavori
                        Assert.Equal("   O-L  ", f.PesoTotale.Text)
                        Assert.Equal(Color.Red, f.PesoTotale.ForeColor)
                        Assert.Equal(Color.Lime, f.Peso2.ForeColor)
+                       ' A port that fails to open for a while does not stop the polling.
+                       f.SerialPort1.PortName = s.Cartella & "/none"
+                       Attendi(Function() False, 1)
+                       f.SerialPort1.PortName = s.Porta
+                       s.Segnali(1.0)
+                       Aspetta(Function() f.Peso1.Text.Trim() = "150000")
                    End Sub)
         End Using
     End Sub
@@ -102,9 +108,14 @@ Public Class Lavori
                        f.TextBox2.Text = "300"
                        f.DelayButton.PerformClick()
                        Assert.Equal(300, f.Timer1.Interval)
+                       f.TextBox2.Text = "abc"
+                       f.DelayButton.PerformClick()
+                       Assert.Equal(300, f.Timer1.Interval)
                        f.TabTaratura.SelectedTab = f.SaveCal
                        f.FineButton.PerformClick()
                        Aspetta(Function() File.Exists(Path.Combine(s.Cartella, "flash.txt")))
+                       ' Saving reloads the fields, the delay too, past the refused entry.
+                       Aspetta(Function() f.TextBox2.Text = " 300")
                    End Sub)
             Dim flash = s.Flash()
             Assert.Equal({2, 3, 7, 9}, {flash.Canali, flash.Rate, flash.Filtro, flash.Divisione})
@@ -170,6 +181,12 @@ Public Class Lavori
                        f.LoadButton.PerformClick()
                        Aspetta(Function() f.Peso3.Visible And f.Peso1.Text.Trim() = "500")
                        Assert.Equal(" 4", f.TextChannel.Text)
+                       Dim corto = Path.Combine(s.Cartella, "Short.txt")
+                       File.WriteAllLines(corto, {" 4", "1000"})
+                       FileScelto = corto
+                       Dim visti = Messaggi.Count
+                       f.LoadButton.PerformClick()
+                       Aspetta(Function() flag_operazione = 0 And Messaggi.Count > visti)
                    End Sub)
             Assert.Equal({" 4", "1000;2;0;"}, File.ReadAllLines(cfg).Take(2))
         End Using
