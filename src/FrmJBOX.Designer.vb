@@ -152,10 +152,10 @@ Partial Class FrmJBOX
         Me.BoxIP3 = New System.Windows.Forms.TextBox()
         Me.BoxIP4 = New System.Windows.Forms.TextBox()
         Me.Subnet = New System.Windows.Forms.Label()
-        Me.BoxMusk1 = New System.Windows.Forms.TextBox()
-        Me.BoxMusk2 = New System.Windows.Forms.TextBox()
-        Me.BoxMusk3 = New System.Windows.Forms.TextBox()
-        Me.BoxMusk4 = New System.Windows.Forms.TextBox()
+        Me.BoxMask1 = New System.Windows.Forms.TextBox()
+        Me.BoxMask2 = New System.Windows.Forms.TextBox()
+        Me.BoxMask3 = New System.Windows.Forms.TextBox()
+        Me.BoxMask4 = New System.Windows.Forms.TextBox()
         Me.Butt_ReadIP = New System.Windows.Forms.Button()
         Me.Canale = New System.Windows.Forms.Label()
         Me.PanelDim = New System.Windows.Forms.Panel()
@@ -1496,10 +1496,10 @@ Partial Class FrmJBOX
         Me.PanelEthernet.Controls.Add(Me.BoxIP3)
         Me.PanelEthernet.Controls.Add(Me.BoxIP4)
         Me.PanelEthernet.Controls.Add(Me.Subnet)
-        Me.PanelEthernet.Controls.Add(Me.BoxMusk1)
-        Me.PanelEthernet.Controls.Add(Me.BoxMusk2)
-        Me.PanelEthernet.Controls.Add(Me.BoxMusk3)
-        Me.PanelEthernet.Controls.Add(Me.BoxMusk4)
+        Me.PanelEthernet.Controls.Add(Me.BoxMask1)
+        Me.PanelEthernet.Controls.Add(Me.BoxMask2)
+        Me.PanelEthernet.Controls.Add(Me.BoxMask3)
+        Me.PanelEthernet.Controls.Add(Me.BoxMask4)
         Me.PanelEthernet.Controls.Add(Me.Butt_ReadIP)
         Me.PanelEthernet.Location = New System.Drawing.Point(3, 191)
         Me.PanelEthernet.Name = "PanelEthernet"
@@ -1571,42 +1571,42 @@ Partial Class FrmJBOX
         Me.Subnet.TabIndex = 98
         Me.Subnet.Text = "Subnet:"
         Me.Subnet.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        'BoxMusk1
-        Me.BoxMusk1.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.BoxMusk1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BoxMusk1.Location = New System.Drawing.Point(138, 42)
-        Me.BoxMusk1.Name = "BoxMusk1"
-        Me.BoxMusk1.Size = New System.Drawing.Size(34, 22)
-        Me.BoxMusk1.TabIndex = 99
-        Me.BoxMusk1.Text = "xxx"
-        Me.BoxMusk1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        'BoxMusk2
-        Me.BoxMusk2.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.BoxMusk2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BoxMusk2.Location = New System.Drawing.Point(177, 42)
-        Me.BoxMusk2.Name = "BoxMusk2"
-        Me.BoxMusk2.Size = New System.Drawing.Size(34, 22)
-        Me.BoxMusk2.TabIndex = 100
-        Me.BoxMusk2.Text = "xxx"
-        Me.BoxMusk2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        'BoxMusk3
-        Me.BoxMusk3.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.BoxMusk3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BoxMusk3.Location = New System.Drawing.Point(215, 42)
-        Me.BoxMusk3.Name = "BoxMusk3"
-        Me.BoxMusk3.Size = New System.Drawing.Size(34, 22)
-        Me.BoxMusk3.TabIndex = 101
-        Me.BoxMusk3.Text = "xxx"
-        Me.BoxMusk3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        'BoxMusk4
-        Me.BoxMusk4.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.BoxMusk4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.BoxMusk4.Location = New System.Drawing.Point(255, 42)
-        Me.BoxMusk4.Name = "BoxMusk4"
-        Me.BoxMusk4.Size = New System.Drawing.Size(34, 22)
-        Me.BoxMusk4.TabIndex = 102
-        Me.BoxMusk4.Text = "xxx"
-        Me.BoxMusk4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'BoxMask1
+        Me.BoxMask1.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.BoxMask1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BoxMask1.Location = New System.Drawing.Point(138, 42)
+        Me.BoxMask1.Name = "BoxMask1"
+        Me.BoxMask1.Size = New System.Drawing.Size(34, 22)
+        Me.BoxMask1.TabIndex = 99
+        Me.BoxMask1.Text = "xxx"
+        Me.BoxMask1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'BoxMask2
+        Me.BoxMask2.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.BoxMask2.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BoxMask2.Location = New System.Drawing.Point(177, 42)
+        Me.BoxMask2.Name = "BoxMask2"
+        Me.BoxMask2.Size = New System.Drawing.Size(34, 22)
+        Me.BoxMask2.TabIndex = 100
+        Me.BoxMask2.Text = "xxx"
+        Me.BoxMask2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'BoxMask3
+        Me.BoxMask3.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.BoxMask3.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BoxMask3.Location = New System.Drawing.Point(215, 42)
+        Me.BoxMask3.Name = "BoxMask3"
+        Me.BoxMask3.Size = New System.Drawing.Size(34, 22)
+        Me.BoxMask3.TabIndex = 101
+        Me.BoxMask3.Text = "xxx"
+        Me.BoxMask3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        'BoxMask4
+        Me.BoxMask4.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.BoxMask4.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BoxMask4.Location = New System.Drawing.Point(255, 42)
+        Me.BoxMask4.Name = "BoxMask4"
+        Me.BoxMask4.Size = New System.Drawing.Size(34, 22)
+        Me.BoxMask4.TabIndex = 102
+        Me.BoxMask4.Text = "xxx"
+        Me.BoxMask4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         'Butt_ReadIP
         Me.Butt_ReadIP.Anchor = System.Windows.Forms.AnchorStyles.Top
         Me.Butt_ReadIP.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -1889,10 +1889,10 @@ Partial Class FrmJBOX
     Friend WithEvents PanelSettings As System.Windows.Forms.Panel
     Friend WithEvents Butt_ReadIP As System.Windows.Forms.Button
     Friend WithEvents Butt_ProgIP As System.Windows.Forms.Button
-    Friend WithEvents BoxMusk4 As System.Windows.Forms.TextBox
-    Friend WithEvents BoxMusk3 As System.Windows.Forms.TextBox
-    Friend WithEvents BoxMusk2 As System.Windows.Forms.TextBox
-    Friend WithEvents BoxMusk1 As System.Windows.Forms.TextBox
+    Friend WithEvents BoxMask4 As System.Windows.Forms.TextBox
+    Friend WithEvents BoxMask3 As System.Windows.Forms.TextBox
+    Friend WithEvents BoxMask2 As System.Windows.Forms.TextBox
+    Friend WithEvents BoxMask1 As System.Windows.Forms.TextBox
     Friend WithEvents Subnet As System.Windows.Forms.Label
     Friend WithEvents BoxIP4 As System.Windows.Forms.TextBox
     Friend WithEvents BoxIP3 As System.Windows.Forms.TextBox

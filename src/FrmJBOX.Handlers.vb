@@ -99,8 +99,8 @@ Partial Public Class FrmJBOX
         Dim TentativiZero As Byte = 0
 
         Do While (1)
-            Dim Steel As String = ""
-            Dim App As Char
+            Dim Risposta As String = ""
+            Dim Carattere As Char
             If PortSerial.IsOpen Then
                 PortSerial.Write(Chr(2) & "O1" & Chr(4))
                 ' The wait ends only when timeout_com reaches zero, and it falls only while a tick
@@ -121,18 +121,18 @@ Partial Public Class FrmJBOX
                     ' to the timeout branch below.
                     Do
                         If PortSerial.BytesToRead <> 0 Then
-                            App = Chr(PortSerial.ReadByte())
-                            Steel = Steel + App
+                            Carattere = Chr(PortSerial.ReadByte())
+                            Risposta = Risposta + Carattere
                         End If
                         Application.DoEvents()
-                    Loop While (App <> Chr(4) And Variabili.timeout_com)
+                    Loop While (Carattere <> Chr(4) And Variabili.timeout_com)
                 Catch ex As Exception
 
                 End Try
 
                 If Variabili.timeout_com Then
                     ' Expects one leading byte, then ACK (6) when the device accepts the zero.
-                    If Asc(Mid(Steel, 2, 1)) = 6 Then
+                    If Asc(Mid(Risposta, 2, 1)) = 6 Then
                         Return (True)
                     Else
                         If (TentativiZero > 5) Then

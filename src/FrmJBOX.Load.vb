@@ -62,14 +62,14 @@ Partial Public Class FrmJBOX
     ''' </summary>
     Private Sub FrmJBOX_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim PDT00 As String
-        Dim PDT1515 As String = "PDT415"
-        Dim PDT1401 As String = "PDT409"
-        Dim PDT1411 As String = "PDT411"
+        Dim PDT415 As String = "PDT415"
+        Dim PDT409 As String = "PDT409"
+        Dim PDT411 As String = "PDT411"
 
         'MODIF PDT418 per nuova JBOX WiFi
-        Dim PDT1417 As String = "PDT417"
-        Dim PDT1418 As String = "PDT418"
-        Dim PDT1419 As String = "PDT419"
+        Dim PDT417 As String = "PDT417"
+        Dim PDT418 As String = "PDT418"
+        Dim PDT419 As String = "PDT419"
 
         AddUSBHandler()
         Gestione_Lingua_JBOX()
@@ -116,28 +116,27 @@ Partial Public Class FrmJBOX
 
 
             ' These Ifs are independent, but the codes are distinct, so at most one of them
-            ' matches. The value of each variable is what gets compared, not its name. PDT409,
-            ' PDT417 and PDT418 share program 18.
-            If String.Compare(PDT00, PDT1515) = 0 Then    ' confronto condizionato
+            ' matches. PDT409, PDT417 and PDT418 share program 18.
+            If String.Compare(PDT00, PDT415) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 15
             End If
 
-            If String.Compare(PDT00, PDT1401) = 0 Then    ' confronto condizionato
+            If String.Compare(PDT00, PDT409) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 18
             End If
 
             'MODIF PDT418 e PDT419 per nuova JBOX WiFi
-            If String.Compare(PDT00, PDT1417) = 0 Then    ' confronto condizionato
+            If String.Compare(PDT00, PDT417) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 18
             End If
-            If String.Compare(PDT00, PDT1418) = 0 Then    ' confronto condizionato
+            If String.Compare(PDT00, PDT418) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 18
             End If
-            If String.Compare(PDT00, PDT1419) = 0 Then    ' confronto condizionato
+            If String.Compare(PDT00, PDT419) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 19
             End If
 
-            If String.Compare(PDT00, PDT1411) = 0 Then    ' confronto condizionato
+            If String.Compare(PDT00, PDT411) = 0 Then    ' confronto condizionato
                 Variabili.Num_Programma = 11
             End If
 

@@ -49,10 +49,10 @@ Partial Public Class FrmJBOX
                             BoxIP3.Visible = False
                             BoxIP4.Visible = False
                             Subnet.Visible = False
-                            BoxMusk1.Visible = False
-                            BoxMusk2.Visible = False
-                            BoxMusk3.Visible = False
-                            BoxMusk4.Visible = False
+                            BoxMask1.Visible = False
+                            BoxMask2.Visible = False
+                            BoxMask3.Visible = False
+                            BoxMask4.Visible = False
                             Butt_ProgIP.Visible = False
                             Butt_ReadIP.Visible = False
                         Else
@@ -62,10 +62,10 @@ Partial Public Class FrmJBOX
                             BoxIP3.Visible = True
                             BoxIP4.Visible = True
                             Subnet.Visible = True
-                            BoxMusk1.Visible = True
-                            BoxMusk2.Visible = True
-                            BoxMusk3.Visible = True
-                            BoxMusk4.Visible = True
+                            BoxMask1.Visible = True
+                            BoxMask2.Visible = True
+                            BoxMask3.Visible = True
+                            BoxMask4.Visible = True
                             Butt_ProgIP.Visible = True
                             Butt_ReadIP.Visible = True
                         End If
@@ -263,10 +263,10 @@ Partial Public Class FrmJBOX
                     AddrIP2 = BoxIP2.Text
                     AddrIP3 = BoxIP3.Text
                     AddrIP4 = BoxIP4.Text
-                    Musk1 = BoxMusk1.Text
-                    Musk2 = BoxMusk2.Text
-                    Musk3 = BoxMusk3.Text
-                    Musk4 = BoxMusk4.Text
+                    Mask1 = BoxMask1.Text
+                    Mask2 = BoxMask2.Text
+                    Mask3 = BoxMask3.Text
+                    Mask4 = BoxMask4.Text
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
                     End If
@@ -292,10 +292,10 @@ Partial Public Class FrmJBOX
                         BoxIP2.Text = AddrIP2
                         BoxIP3.Text = AddrIP3
                         BoxIP4.Text = AddrIP4
-                        BoxMusk1.Text = Musk1
-                        BoxMusk2.Text = Musk2
-                        BoxMusk3.Text = Musk3
-                        BoxMusk4.Text = Musk4
+                        BoxMask1.Text = Mask1
+                        BoxMask2.Text = Mask2
+                        BoxMask3.Text = Mask3
+                        BoxMask4.Text = Mask4
                         MsgBox(ReadTCP, MsgBoxStyle.Information, LeggiTCP)
 
                     Else

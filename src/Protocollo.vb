@@ -38,8 +38,8 @@ Module Protocollo
         Dim Tentativi As Byte = 0
 
         Do While (1)
-            Dim Steel As String = ""
-            Dim App As Char = Nothing
+            Dim Risposta As String = ""
+            Dim Carattere As Char = Nothing
             If PortSerial.IsOpen Then
                 If PortSerial.BytesToRead <> 0 Then PortSerial.DiscardInBuffer()
                 PortSerial.Write(Chr(2) & Comando & Chr(4))
@@ -52,19 +52,19 @@ Module Protocollo
                     End While
                     Do
                         If PortSerial.BytesToRead <> 0 Then
-                            App = Chr(PortSerial.ReadByte())
-                            Steel = Steel + App
+                            Carattere = Chr(PortSerial.ReadByte())
+                            Risposta = Risposta + Carattere
                         End If
                         Application.DoEvents()
-                    Loop While (App <> Chr(4) And Variabili.timeout_com <> 0)
+                    Loop While (Carattere <> Chr(4) And Variabili.timeout_com <> 0)
                 Catch ex As Exception
 
                 End Try
 
-                If App = Chr(4) And Mid(Steel, 2, 1) = Chr(21) Then
+                If Carattere = Chr(4) And Mid(Risposta, 2, 1) = Chr(21) Then
                     Return Nothing
-                ElseIf App = Chr(4) And Mid(Steel, 2, 1) = Chr(6) Then
-                    Dim Dati As String = Mid(Steel, 3, Len(Steel) - 3)
+                ElseIf Carattere = Chr(4) And Mid(Risposta, 2, 1) = Chr(6) Then
+                    Dim Dati As String = Mid(Risposta, 3, Len(Risposta) - 3)
                     If Not Numeri Then Return Dati
                     If Len(Dati) >= 2 Then
                         Dim Corpo As String = Mid(Dati, 1, Len(Dati) - 2)
@@ -142,10 +142,10 @@ Module Protocollo
         AddrIP2 = Numero(Dati, 1)
         AddrIP3 = Numero(Dati, 2)
         AddrIP4 = Numero(Dati, 3)
-        Musk1 = Numero(Dati, 4)
-        Musk2 = Numero(Dati, 5)
-        Musk3 = Numero(Dati, 6)
-        Musk4 = Numero(Dati, 7)
+        Mask1 = Numero(Dati, 4)
+        Mask2 = Numero(Dati, 5)
+        Mask3 = Numero(Dati, 6)
+        Mask4 = Numero(Dati, 7)
         Return True
     End Function
 
@@ -237,7 +237,7 @@ Module Protocollo
     End Function
 
     Public Function Imp_AddrIP(ByRef PortSerial As SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As Boolean
-        Return Comando(PortSerial, Tempo, "CB" & Esa(AddrIP1, 1) & Esa(AddrIP2, 1) & Esa(AddrIP3, 1) & Esa(AddrIP4, 1) & Esa(Musk1, 1) & Esa(Musk2, 1) & Esa(Musk3, 1) & Esa(Musk4, 1))
+        Return Comando(PortSerial, Tempo, "CB" & Esa(AddrIP1, 1) & Esa(AddrIP2, 1) & Esa(AddrIP3, 1) & Esa(AddrIP4, 1) & Esa(Mask1, 1) & Esa(Mask2, 1) & Esa(Mask3, 1) & Esa(Mask4, 1))
     End Function
 
     Public Function TaraZero(ByRef PortSerial As SerialPort, ByRef Tempo As System.Windows.Forms.Timer, ByVal Indice As Object) As Boolean

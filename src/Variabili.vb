@@ -198,10 +198,10 @@ Module Variabili
     Public AddrIP3 As Integer
     Public AddrIP4 As Integer
 
-    Public Musk1 As Integer
-    Public Musk2 As Integer
-    Public Musk3 As Integer
-    Public Musk4 As Integer
+    Public Mask1 As Integer
+    Public Mask2 As Integer
+    Public Mask3 As Integer
+    Public Mask4 As Integer
 
     Public flag_operazione As Byte
     Public flag_leggi_dati As Byte
@@ -284,7 +284,6 @@ Module Variabili
                     Case &H46
                         val_prim = 15
                 End Select
-                val_prim = val_prim
             End If
 
             If Asc(secondo) >= &H30 And Asc(secondo) <= &H39 Then

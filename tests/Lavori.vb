@@ -217,7 +217,7 @@ Public Class Lavori
             Esegui(Sub()
                        Dim f = Connetti(s)
                        Assert.True(f.PanelEthernet.Visible And f.PanelDim.Visible, Application.StartupPath)
-                       Dim ip = {f.BoxIP1, f.BoxIP2, f.BoxIP3, f.BoxIP4, f.BoxMusk1, f.BoxMusk2, f.BoxMusk3, f.BoxMusk4}
+                       Dim ip = {f.BoxIP1, f.BoxIP2, f.BoxIP3, f.BoxIP4, f.BoxMask1, f.BoxMask2, f.BoxMask3, f.BoxMask4}
                        Dim valori = {"10", "1", "2", "3", "255", "255", "0", "0"}
                        For i = 0 To 7
                            ip(i).Text = valori(i)
