@@ -17,7 +17,7 @@ Public Class Config
             Butt_Profinet.Visible = True
             Butt_Ethernet.Visible = True
             Butt_Ethercat.Visible = True
-        ElseIf Connessione_Baud = 9600 Then
+        ElseIf Connessione_Baud = BAUD_9600 Then
             ProfibusButt.Visible = False
             DeviceButt.Visible = False
             Modbusbutt.Visible = False
@@ -49,13 +49,13 @@ Public Class Config
         ButtonSpan8.BackColor = Color.Gainsboro
     End Sub
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        flag_operazione = 22
+        flag_operazione = SAVE_ZERO_SPAN
         Me.Close()
     End Sub
     Private Sub Button_Reset_Click(sender As Object, e As EventArgs) Handles Button_Reset.Click
-        ' Only Yes sets 25; No leaves any pending flag_operazione as it was.
+        ' Only Yes sets AZZERA_CONTATORE; No leaves any pending flag_operazione as it was.
         If MsgBox(AzzeraCont, MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "") = MsgBoxResult.Yes Then
-            flag_operazione = 25
+            flag_operazione = AZZERA_CONTATORE
         End If
     End Sub
 
@@ -66,26 +66,26 @@ Public Class Config
         ' runs.
         Select Case ritorno
             Case "Profibus"
-                Protoc = 0
-                flag_operazione = 16
+                Protoc = PROFIBUS
+                flag_operazione = SET_PROTOCOLLO
             Case "Devicenet"
-                Protoc = 1
-                flag_operazione = 16
+                Protoc = DEVICENET
+                flag_operazione = SET_PROTOCOLLO
             Case "Modbus"
-                Protoc = 2
-                flag_operazione = 16
+                Protoc = MODBUS
+                flag_operazione = SET_PROTOCOLLO
             Case "Canopen"
-                Protoc = 3
-                flag_operazione = 16
+                Protoc = CANOPEN
+                flag_operazione = SET_PROTOCOLLO
             Case "Profinet"
-                Protoc = 4
-                flag_operazione = 16
+                Protoc = PROFINET
+                flag_operazione = SET_PROTOCOLLO
             Case "Ethernet IP"
-                Protoc = 5
-                flag_operazione = 16
+                Protoc = ETHERNET_IP
+                flag_operazione = SET_PROTOCOLLO
             Case "EtherCAT"
-                Protoc = 6
-                flag_operazione = 16
+                Protoc = ETHERCAT
+                flag_operazione = SET_PROTOCOLLO
         End Select
         FrmJBOX.Set_Baud_Layer()
     End Sub
@@ -96,7 +96,7 @@ Public Class Config
         ' The channel is the last character of the button name, so ButtonZero1 to ButtonZero8 give
         ' 1 to 8. A renamed button or a two-digit channel would select the wrong channel.
         SelectChannel = Val(ritorno.Substring(ritorno.Length - 1))
-        flag_operazione = 3
+        flag_operazione = SAVE_ZERO
     End Sub
 
     Private Sub Span_Click(sender As Object, e As EventArgs) Handles ButtonSpan1.Click, ButtonSpan2.Click, ButtonSpan3.Click, ButtonSpan4.Click, ButtonSpan5.Click, ButtonSpan6.Click, ButtonSpan7.Click, ButtonSpan8.Click
@@ -104,7 +104,7 @@ Public Class Config
         CType(sender, Button).BackColor = Color.Gainsboro
         ' Same naming rule as Zero_Click: ButtonSpan5 selects channel 5.
         SelectChannel = Val(ritorno.Substring(ritorno.Length - 1))
-        flag_operazione = 4
+        flag_operazione = SAVE_SPAN
     End Sub
     Public Sub Color_Protocoll()
         Try
@@ -119,13 +119,13 @@ Public Class Config
 
             ' Protoc codes 0 to 6 follow the same order as in Fieldbus_Click. Any other value
             ' leaves every button black.
-            If Protoc = 0 Then ProfibusButt.ForeColor = Color.Red
-            If Protoc = 1 Then DeviceButt.ForeColor = Color.Red
-            If Protoc = 2 Then Modbusbutt.ForeColor = Color.Red
-            If Protoc = 3 Then CanopenButt.ForeColor = Color.Red
-            If Protoc = 4 Then Butt_Profinet.ForeColor = Color.Red
-            If Protoc = 5 Then Butt_Ethernet.ForeColor = Color.Red
-            If Protoc = 6 Then Butt_Ethercat.ForeColor = Color.Red
+            If Protoc = PROFIBUS Then ProfibusButt.ForeColor = Color.Red
+            If Protoc = DEVICENET Then DeviceButt.ForeColor = Color.Red
+            If Protoc = MODBUS Then Modbusbutt.ForeColor = Color.Red
+            If Protoc = CANOPEN Then CanopenButt.ForeColor = Color.Red
+            If Protoc = PROFINET Then Butt_Profinet.ForeColor = Color.Red
+            If Protoc = ETHERNET_IP Then Butt_Ethernet.ForeColor = Color.Red
+            If Protoc = ETHERCAT Then Butt_Ethercat.ForeColor = Color.Red
         Catch ex As Exception
         End Try
     End Sub

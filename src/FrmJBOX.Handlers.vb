@@ -137,7 +137,7 @@ Partial Public Class FrmJBOX
                     Else
                         If (TentativiZero > 5) Then
                             MsgBox(ErrorAzzerato, MsgBoxStyle.Critical, "")
-                            Variabili.flag_operazione = 0
+                            Variabili.flag_operazione = LEGGI_PESO
                             Return (False)
                         Else
                             ' Pauses another five ticks before resending. The timer is still
@@ -153,7 +153,7 @@ Partial Public Class FrmJBOX
                     ' A timeout retries at once, without the extra pause used after a refusal.
                     If (TentativiZero > 5) Then
                         MsgBox(Testo_ErrCom, MsgBoxStyle.Critical)
-                        Variabili.flag_operazione = 0
+                        Variabili.flag_operazione = LEGGI_PESO
                         Return (False)
                     Else
                         TentativiZero += 1
@@ -164,7 +164,7 @@ Partial Public Class FrmJBOX
                 ' opening it.
                 If (TentativiZero > 5) Then
                     MsgBox(Testo_ErrPort, MsgBoxStyle.Critical)
-                    Variabili.flag_operazione = 0
+                    Variabili.flag_operazione = LEGGI_PESO
                     Return (False)
                 Else
                     TentativiZero += 1
@@ -182,19 +182,19 @@ Partial Public Class FrmJBOX
         ' differ, and must match the text on the button after a language change.
         If DisconnectButton.Text = TestoDisconetti Then
             DisconnectButton.Text = TestoConnetti
-            Variabili.flag_operazione = 8
+            Variabili.flag_operazione = DISCONNECT_OPERATION
         Else
             DisconnectButton.Text = TestoDisconetti
             ' Reconnecting clears the request and restarts Timer1.
-            Variabili.flag_operazione = 0
+            Variabili.flag_operazione = LEGGI_PESO
             Timer1.Start()
         End If
     End Sub
 
     ' Flag per abilitare la uscita dall'utilizzo dei comandi 
     Private Sub EscButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EscButton.Click
-        ' Uses the same code 9 as the Exit menu item.
-        Variabili.flag_operazione = 9
+        ' Uses the same request as the Exit menu item.
+        Variabili.flag_operazione = EXIT_WITHOUT_SAVE
     End Sub
 
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
@@ -216,7 +216,7 @@ Partial Public Class FrmJBOX
                 ' An existing file with this name is overwritten, not appended to.
                 DataFile = New System.IO.StreamWriter(FileSave)
                 Dim SalvaIntesta As String
-                If Lingua = 0 Then
+                If Lingua = INGLESE Then
                     SalvaIntesta = "Index;Channel 1;Channel 2;Channel 3;Channel 4;Channel 5;Channel 6;Channel 7;Channel 8;Total;Date & Time"
                 Else
                     SalvaIntesta = "Indeks;Kanał 1;Kanał 2;Kanał 3;Kanał 4;Kanał 5;Kanał 6;Kanał 7;Kanał 8;Suma;Data & czas"
@@ -249,7 +249,7 @@ Partial Public Class FrmJBOX
     Private Sub SetChButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetChButton.Click
         ' Buttons like this only post a request code in flag_operazione and send nothing
         ' themselves. The codes must stay in step with whatever reads the flag.
-        Variabili.flag_operazione = 11
+        Variabili.flag_operazione = SET_CANALI
     End Sub
 
     ' Pulsante per la visualizzaizone delle configurazioni 
@@ -271,7 +271,7 @@ Partial Public Class FrmJBOX
             ' Index 8 is the "All" entry. ComboBoxCh_SelectedIndexChanged shows indexes 0 to 7 as
             ' channels 1 to 8.
             ComboBoxCh.SelectedIndex = 8
-            If Lingua = 0 Then
+            If Lingua = INGLESE Then
                 NumOfChan.Text = "Number of Channel: " & Str(NumCanali)
                 LabelChan.Text = "Channel: All"
             Else
@@ -345,7 +345,7 @@ Partial Public Class FrmJBOX
             ComboBoxCmp.SelectedIndex = Compatib
 
             ' At 9600 baud the baud and format controls are hidden.
-            If Connessione_Baud <> 9600 Then
+            If Connessione_Baud <> BAUD_9600 Then
                 Set_Baud_Layer()
             Else
                 ComboBaud.Visible = False
@@ -483,7 +483,7 @@ Partial Public Class FrmJBOX
     Private Sub RateButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RateButton.Click
         ' Posts a request only when the selection differs from the rate already stored.
         If ComboBoxRate.SelectedIndex <> Output_Rate Then
-            Variabili.flag_operazione = 12
+            Variabili.flag_operazione = SET_RATE
         End If
 
     End Sub
@@ -515,32 +515,32 @@ Partial Public Class FrmJBOX
 
     'FIltri digitali 
     Private Sub FilterButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilterButton.Click
-        Variabili.flag_operazione = 13
+        Variabili.flag_operazione = SET_FILTER
     End Sub
 
     'Valori Divisione 
     Private Sub ValDivButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ValDivButton.Click
-        Variabili.flag_operazione = 5
+        Variabili.flag_operazione = SET_VALDIV
     End Sub
 
     'Funzione per azzerare 
     Private Sub Zero_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Zero_button.Click
-        Variabili.flag_operazione = 1
+        Variabili.flag_operazione = TARA_ZERO
     End Sub
 
     'Funzione f.s. 
     Private Sub FSbutton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FSbutton.Click
-        Variabili.flag_operazione = 2
+        Variabili.flag_operazione = TARA_SPAN
     End Sub
 
     'Funzione di calibrazione 
     Private Sub CalButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalButton.Click
-        Variabili.flag_operazione = 7
+        Variabili.flag_operazione = TARA_SHEET
     End Sub
 
     Private Sub SaveEscButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveEscButton.Click
         'Funzione per il salvataggio dei dati e ritorna in modo simulazione 
-        Variabili.flag_operazione = 10
+        Variabili.flag_operazione = EXIT_AND_SAVE
     End Sub
 
     ' Funzione che permette l'impostazione del leatenza da comunicazione seriale 
@@ -560,7 +560,7 @@ Partial Public Class FrmJBOX
     End Sub
 
     Private Sub BootButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BootButton.Click
-        Variabili.flag_operazione = 15
+        Variabili.flag_operazione = ENTER_BOOT
     End Sub
 
     Private Sub ZeroFSButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZeroFSButt.Click
@@ -582,9 +582,9 @@ Partial Public Class FrmJBOX
             OpenFile.ShowDialog()
             Variabili.FileOpen = OpenFile.FileName
             If FileOpen <> vbNullString Then
-                ' Reset before posting code 20 so no count carries over from an earlier load.
+                ' Reset before posting LOAD_CONFIGURATION so no count carries over from an earlier load.
                 Variabili.Numero_Righe = 0
-                Variabili.flag_operazione = 20
+                Variabili.flag_operazione = LOAD_CONFIGURATION
             End If
         Catch ex As Exception
 
@@ -593,12 +593,12 @@ Partial Public Class FrmJBOX
 
     'Funzione per il settaggio del Baud Rate
     Private Sub SetBaud_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetBaud.Click
-        Variabili.flag_operazione = 18
+        Variabili.flag_operazione = SET_BAUD
     End Sub
 
     'Funzione per il settaggio dell'indirizzo di CPU
     Private Sub SetAddress_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetAddress.Click
-        Variabili.flag_operazione = 19
+        Variabili.flag_operazione = SET_ADDRESS
     End Sub
 
     Private Sub ComboBoxVisual_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxVisual.SelectedIndexChanged
@@ -607,8 +607,8 @@ Partial Public Class FrmJBOX
             ' The selected index is the display mode: 0 is weight, 1 is points and 2 is mV/V.
             flag_leggi_dati = ComboBoxVisual.SelectedIndex
 
-            If flag_leggi_dati = 2 Then
-                If Lingua = 1 Then
+            If flag_leggi_dati = MILLIVOLT Then
+                If Lingua = POLACCO Then
                     Weight1.Text = "Miliwolt/V 1"
                     Weight2.Text = "Miliwolt/V 2"
                     Weight3.Text = "Miliwolt/V 3"
@@ -632,8 +632,8 @@ Partial Public Class FrmJBOX
                 ' No total is shown in mV/V mode.
                 WeightTot.Visible = False
                 PesoTotale.Visible = False
-            ElseIf flag_leggi_dati = 0 Then
-                If Lingua = 1 Then
+            ElseIf flag_leggi_dati = PESO_LORDO Then
+                If Lingua = POLACCO Then
                     Weight1.Text = "Waga 1"
                     Weight2.Text = "Waga 2"
                     Weight3.Text = "Waga 3"
@@ -655,8 +655,8 @@ Partial Public Class FrmJBOX
 
                 WeightTot.Visible = True
                 PesoTotale.Visible = True
-            ElseIf flag_leggi_dati = 1 Then
-                If Lingua = 1 Then
+            ElseIf flag_leggi_dati = PUNTI Then
+                If Lingua = POLACCO Then
                     Weight1.Text = "Punkty 1"
                     Weight2.Text = "Punkty 2"
                     Weight3.Text = "Punkty 3"
@@ -692,7 +692,7 @@ Partial Public Class FrmJBOX
     'SALVA LA CONFIGURAZIONE IN UN FILE TESTO 
     Private Sub SalvaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalvaButton.Click
         Try
-            If Lingua = 0 Then
+            If Lingua = INGLESE Then
                 SaveFile.Filter = "Text File|*.txt"
                 SaveFile.Title = "Save file"
             Else
@@ -701,12 +701,12 @@ Partial Public Class FrmJBOX
             End If
             SaveFile.SupportMultiDottedExtensions = False
             SaveFile.FileName = "Config.txt"
-            ' Cancel or an empty name resets the request to 0 instead of posting code 21.
+            ' Cancel or an empty name resets the request to LEGGI_PESO instead of posting SAVE_TO_FILE.
             If (SaveFile.ShowDialog = Windows.Forms.DialogResult.Cancel) Or (SaveFile.FileName = vbNullString) Then
-                Variabili.flag_operazione = 0
+                Variabili.flag_operazione = LEGGI_PESO
             Else
                 Variabili.FileSave = SaveFile.FileName
-                Variabili.flag_operazione = 21
+                Variabili.flag_operazione = SAVE_TO_FILE
             End If
         Catch ex As Exception
 
@@ -715,7 +715,7 @@ Partial Public Class FrmJBOX
     End Sub
 
     Private Sub FineButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FineButton.Click
-        Variabili.flag_operazione = 14
+        Variabili.flag_operazione = SAVE_AND_END
     End Sub
 
     'Funzione per il lancio del manuale utente 
@@ -726,7 +726,7 @@ Partial Public Class FrmJBOX
             Process.Start(Application.StartupPath & "\" & "Man_PWIN02.pdf")
 
         Catch ex As Exception
-            If Lingua = 0 Then
+            If Lingua = INGLESE Then
                 MsgBox("Manual not available", MsgBoxStyle.Critical)
             Else
                 MsgBox("Podręcznik nie jest dostępna", MsgBoxStyle.Critical)
@@ -737,14 +737,14 @@ Partial Public Class FrmJBOX
 
     ' Controllo per l'uscita dalla programma 
     Private Sub EsciToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EsciToolStripMenuItem.Click
-        ' Uses the same code 9 as EscButton.
-        Variabili.flag_operazione = 9
+        ' Uses the same request as EscButton.
+        Variabili.flag_operazione = EXIT_WITHOUT_SAVE
     End Sub
 
     Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnglishToolStripMenuItem.Click
         Dim Scrivi_Text_File As String
         Dim Filepath As String
-        Variabili.Lingua = 0 ' Inglese 
+        Variabili.Lingua = INGLESE ' Inglese 
 
         ' Labels switch before the file write, so a failed write still leaves the chosen language
         ' on screen.
@@ -767,7 +767,7 @@ Partial Public Class FrmJBOX
     Private Sub PolskiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PolskiToolStripMenuItem.Click
         Dim Scrivi_Text_File As String
         Dim Filepath As String
-        Variabili.Lingua = 1 'Polacco 
+        Variabili.Lingua = POLACCO 'Polacco 
 
         Gestione_Lingua_JBOX()
 
@@ -785,17 +785,17 @@ Partial Public Class FrmJBOX
 
     'Funzione per la programmazione dell'indirizzo di CPU remoto
     Private Sub Butt_ProgIP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_ProgIP.Click
-        Variabili.flag_operazione = 23
+        Variabili.flag_operazione = SET_IP_MASK
     End Sub
 
     'Funzione per la lettura dell'indirizzo di CPU Remoto
     Private Sub Butt_ReadIP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_ReadIP.Click
-        Variabili.flag_operazione = 24
+        Variabili.flag_operazione = READ_IP_MASK
     End Sub
 
     'Funzione per la lettura della dimensione delle aree
     Private Sub Butt_Read_Area_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Butt_Read_Area.Click
-        Variabili.flag_operazione = 27
+        Variabili.flag_operazione = READ_DIMENSIONI
     End Sub
 
     'Funzione per la programmazione della dimensione delle aree
@@ -804,7 +804,7 @@ Partial Public Class FrmJBOX
         ' Both sizes are set before the request code is posted.
         Input_Dim = (Me.ComboIN_Area.SelectedIndex * 32) + 32
         Output_Dim = (Me.ComboOUT_Area.SelectedIndex * 32) + 32
-        Variabili.flag_operazione = 28
+        Variabili.flag_operazione = SET_DIMENSIONI
     End Sub
 
     Private Sub FrmJBOX_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -814,14 +814,14 @@ Partial Public Class FrmJBOX
     End Sub
 
     Private Sub SetPDT404_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetPDT404.Click
-        Variabili.flag_operazione = 29
+        Variabili.flag_operazione = SET_COMPATIB
     End Sub
 
     ''' <summary>
-    ''' Only records request 30 in flag_operazione; this handler sends nothing itself.
+    ''' Only records SET_FORMATO in flag_operazione; this handler sends nothing itself.
     ''' </summary>
     Private Sub SetFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetFormat.Click
-        flag_operazione = 30
+        flag_operazione = SET_FORMATO
     End Sub
 
     ''' <summary>
@@ -854,12 +854,12 @@ Partial Public Class FrmJBOX
         TextZero6.Text = "-0.5000"
         TextZero7.Text = "-0.5000"
         TextZero8.Text = "-0.5000"
-        ' Only program 35001 at release 10 or later gets request 31; any other program or an older
-        ' release gets request 7, so a new firmware needing request 31 must be added to this test.
+        ' Only program 35001 at release 10 or later gets TARA_DEFAULT; any other program or an older
+        ' release gets TARA_SHEET, so a new firmware needing TARA_DEFAULT must be added to this test.
         If Num_Programma = 35001 And Num_Release >= 10 Then
-            flag_operazione = 31
+            flag_operazione = TARA_DEFAULT
         Else
-            flag_operazione = 7
+            flag_operazione = TARA_SHEET
         End If
     End Sub
 End Class

@@ -12,14 +12,14 @@ Partial Public Class FrmJBOX
 
         ' Program 11 shows the baud selector under any protocol. This branch hides the format
         ' controls.
-        If Protoc = 1 Or Protoc = 3 Or Num_Programma = 11 Then
+        If Protoc = DEVICENET Or Protoc = CANOPEN Or Num_Programma = 11 Then
             ComboBaud.Visible = True
             SetBaud.Visible = True
             Label17.Visible = True
             Label15.Visible = False
             SetFormat.Visible = False
             ComboFormat.Visible = False
-        ElseIf (Num_Programma = 35001) And (Protoc = 2) Then
+        ElseIf (Num_Programma = 35001) And (Protoc = MODBUS) Then
             '-----------------
             ComboBaud.Visible = True
             SetBaud.Visible = True
@@ -86,7 +86,7 @@ Partial Public Class FrmJBOX
 
             ' With Protoc 3 but Connessione_Baud at 9600, the CAN lists are skipped and the later
             ' branches choose the list.
-            If Connessione_Baud <> 9600 And Protoc = 3 Then
+            If Connessione_Baud <> BAUD_9600 And Protoc = CANOPEN Then
 
                 If Num_Programma = 15 Or Num_Programma = 35001 Then
                     ComboBaud.Items.Add("    LSS")
@@ -123,7 +123,7 @@ Partial Public Class FrmJBOX
                 ComboBaud.Items.Add("  38400")
                 ComboBaud.Items.Add(" 115200")
 
-            ElseIf (Num_Programma = 35001) And (Protoc = 2) Then
+            ElseIf (Num_Programma = 35001) And (Protoc = MODBUS) Then
                 '-----------------
                 ComboBaud.Items.Add("   1200")
                 ComboBaud.Items.Add("   2400")
@@ -143,10 +143,10 @@ Partial Public Class FrmJBOX
             ' BaudCom2 is a list index, not a rate, so one index means different speeds in
             ' different lists. For example, index 3 is "125 K" for programs 15 and 35001 but "250
             ' K" for program 18. A reset here also overwrites the stored value.
-            If Protoc = 1 And BaudCom2 > 2 Then
+            If Protoc = DEVICENET And BaudCom2 > 2 Then
                 BaudCom2 = 0
             End If
-            If Protoc = 3 And BaudCom2 >= ComboBaud.Items.Count Then
+            If Protoc = CANOPEN And BaudCom2 >= ComboBaud.Items.Count Then
                 BaudCom2 = 0
             End If
 

@@ -177,7 +177,7 @@ Partial Public Class FrmJBOX
             ComboBoxRate.Items.Add("   100 Hz")
             ' At 9600 baud only 50 and 100 Hz are offered, so the list then has just indexes 0 and
             ' 1.
-            If Variabili.Baud_Rate <> 9600 Then
+            If Variabili.Baud_Rate <> BAUD_9600 Then
                 ComboBoxRate.Items.Add("   200 Hz")
                 ComboBoxRate.Items.Add("   400 Hz")
                 ComboBoxRate.Items.Add("   800 Hz")
@@ -249,8 +249,8 @@ Partial Public Class FrmJBOX
             ComboBoxVisual.SelectedIndex = 0
 
 
-            Variabili.flag_leggi_dati = 0
-            Variabili.flag_operazione = 0
+            Variabili.flag_leggi_dati = PESO_LORDO
+            Variabili.flag_operazione = LEGGI_PESO
 
             ' This runs only on the success path. The Catch restarts the timer as well, so
             ' continuous reading stops only for the span of this method.
@@ -264,11 +264,11 @@ Partial Public Class FrmJBOX
     End Sub
 
     ''' <summary>
-    ''' Lingua 1 selects Polish and any other value selects English. Both branches must set the same
+    ''' POLACCO selects Polish and any other value selects English. Both branches must set the same
     ''' Variabili texts, since other code reads them whatever the language is.
     ''' </summary>
     Sub Gestione_Lingua_JBOX()                  'Gestione del Menu di lingua Polacco/Inglese
-        If Variabili.Lingua = 1 Then ' Polish
+        If Variabili.Lingua = POLACCO Then ' Polish
 
             Label18.Text = "Wyświetlam:"
             Variabili.TestoVersion = "Wersja oprogram.:"
@@ -600,7 +600,7 @@ Partial Public Class FrmJBOX
         ' The list is cleared first so that a repeated call does not duplicate the entries. Keep
         ' the item order the same in both languages.
         ComboBoxVisual.Items.Clear()
-        If Variabili.Lingua = 1 Then ' Polish
+        If Variabili.Lingua = POLACCO Then ' Polish
             ComboBoxVisual.Items.Add("     WAGA")
             ComboBoxVisual.Items.Add("   PUNKTY")
             ComboBoxVisual.Items.Add("MILIWOLT/V")

@@ -11,23 +11,23 @@ Partial Public Class FrmJBOX
             Dim Indice_compat As Byte
 
 
-            ' flag_operazione picks what this tick does. 0 is live polling, and every command case
-            ' sets it back to 0 when it finishes so the next tick resumes polling. The UI sets it
-            ' to request an action, and the action runs on the next tick.
+            ' flag_operazione picks what this tick does. LEGGI_PESO is live polling, and every command
+            ' case sets it back to LEGGI_PESO when it finishes so the next tick resumes polling. The
+            ' UI sets it to request an action, and the action runs on the next tick.
             Select Case flag_operazione
-                Case Is = 0
+                Case Is = LEGGI_PESO
                     ' Protocols 4, 5 and 6 show the Ethernet panel. The dimension panel appears
                     ' with them only for program numbers 19 and 35001, and also with protocol 0.
                     ' Because this runs on every polling tick, the panels follow any change of
                     ' Protoc.
-                    If Protoc = 4 Or Protoc = 5 Or Protoc = 6 Then
+                    If Protoc = PROFINET Or Protoc = ETHERNET_IP Or Protoc = ETHERCAT Then
                         PanelEthernet.Visible = True
                         If Num_Programma = 19 Or Num_Programma = 35001 Then
                             PanelDim.Visible = True
                         Else
                             PanelDim.Visible = False
                         End If
-                    ElseIf Protoc = 0 Then
+                    ElseIf Protoc = PROFIBUS Then
                         PanelDim.Visible = True
                     Else
                         If Num_Programma = 35002 Then
@@ -42,7 +42,7 @@ Partial Public Class FrmJBOX
                     ' fields and their buttons. Any other protocol shows them.
                     If Num_Programma = 19 Or Num_Programma = 35001 Then
 
-                        If Protoc = 4 Or Protoc = 6 Then
+                        If Protoc = PROFINET Or Protoc = ETHERCAT Then
                             Address_IP.Visible = False
                             BoxIP1.Visible = False
                             BoxIP2.Visible = False
@@ -169,7 +169,7 @@ Partial Public Class FrmJBOX
                             ' over load, the total shows the same marker in red.
                             If Peso3.Text <> "   O-L  " And Peso2.Text <> "   O-L  " And Peso1.Text <> "   O-L  " And Peso4.Text <> "   O-L  " And Peso5.Text <> "   O-L  " And Peso6.Text <> "   O-L  " And Peso7.Text <> "   O-L  " And Peso8.Text <> "   O-L  " Then
 
-                                If flag_leggi_dati = 0 Then
+                                If flag_leggi_dati = PESO_LORDO Then
                                     ' Val of an empty string is 0, so the channels blanked above
                                     ' add nothing to the total. For example, "  12.5" and "   7.5"
                                     ' with six empty entries sum to 20, which the integer branch
@@ -240,7 +240,7 @@ Partial Public Class FrmJBOX
                     End Try
 
 
-                Case Is = 11 ' selezione canale 
+                Case Is = SET_CANALI ' selezione canale 
                     Timer1.Stop()
                     Indice_canale = Val(TextChannel.Text)
                     If SerialPort1.IsOpen = False Then
@@ -253,11 +253,11 @@ Partial Public Class FrmJBOX
                         Init_Valori()
                         MsgBox(SaveCh_OK, MsgBoxStyle.Information, SetChannel)
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 23 ' set indirizzo IP 
+                Case Is = SET_IP_MASK ' set indirizzo IP 
                     Timer1.Stop()
                     AddrIP1 = BoxIP1.Text
                     AddrIP2 = BoxIP2.Text
@@ -277,10 +277,10 @@ Partial Public Class FrmJBOX
                         MsgBox(ErrorSalvaTCP, MsgBoxStyle.Information, ImpostaTCP)
                     End If
 
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 24 ' read indirizzo IP 
+                Case Is = READ_IP_MASK ' read indirizzo IP 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -302,10 +302,10 @@ Partial Public Class FrmJBOX
                         MsgBox(ErrorReadTCP, MsgBoxStyle.Information, LeggiTCP)
                     End If
 
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 27 ' read dimensions 
+                Case Is = READ_DIMENSIONI ' read dimensions 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -321,10 +321,10 @@ Partial Public Class FrmJBOX
                         MsgBox(ErrorReadDim, MsgBoxStyle.Information, LeggiDim)
                     End If
 
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 25 ' azzera peso 
+                Case Is = AZZERA_CONTATORE ' azzera peso 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -335,11 +335,11 @@ Partial Public Class FrmJBOX
                     Else
                         MsgBox(ErrorAzzerato, MsgBoxStyle.Information, "")
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 12 ' set rate 
+                Case Is = SET_RATE ' set rate 
                     Timer1.Stop()
                     Indice_Rate = ComboBoxRate.SelectedIndex
                     If SerialPort1.IsOpen = False Then
@@ -352,10 +352,10 @@ Partial Public Class FrmJBOX
                         OutputRate_Read = Output_Rate
                         MsgBox(SaveOutput, MsgBoxStyle.Information, SetOutput)
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 13 ' set filter 
+                Case Is = SET_FILTER ' set filter 
                     Timer1.Stop()
                     Indice_Filter = Val(TextBoxFilter.Text)
                     If SerialPort1.IsOpen = False Then
@@ -366,10 +366,10 @@ Partial Public Class FrmJBOX
                         FiltroDigit_Read = FiltroDigit
                         MsgBox(SaveFilter, MsgBoxStyle.Information, SetFilter)
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 5 ' set valore divisione massimo 
+                Case Is = SET_VALDIV ' set valore divisione massimo 
                     Timer1.Stop()
                     Dim index_div As Byte
                     index_div = ComboBoxVD.SelectedIndex
@@ -390,10 +390,10 @@ Partial Public Class FrmJBOX
                             MsgBox(ErrorRepeat, MsgBoxStyle.Critical)
                         End If
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 3 ' registra definitivamente zeri
+                Case Is = SAVE_ZERO ' registra definitivamente zeri
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -425,11 +425,11 @@ Partial Public Class FrmJBOX
                             End Select
                         End If
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 4 'registra definitivamente fondo scala
+                Case Is = SAVE_SPAN 'registra definitivamente fondo scala
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -459,36 +459,36 @@ Partial Public Class FrmJBOX
                             End Select
                         End If
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 1 ' tara zero
+                Case Is = TARA_ZERO ' tara zero
                     Timer1.Stop()
                     Indice_Unit = ComboBoxCh.SelectedIndex
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
                     End If
                     If TaraZero(SerialPort1, Timer2, Indice_Unit) = True Then
-                        flag_operazione = 0
+                        flag_operazione = LEGGI_PESO
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 2 ' tara span
+                Case Is = TARA_SPAN ' tara span
                     Timer1.Stop()
                     Indice_Unit = ComboBoxCh.SelectedIndex
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
                     End If
                     If TaraSpan(SerialPort1, Timer2, Indice_Unit, TextBoxFS.Text) = True Then
-                        flag_operazione = 0
+                        flag_operazione = LEGGI_PESO
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 7 ' taratura attraverso la tabella 
+                Case Is = TARA_SHEET ' taratura attraverso la tabella 
                     Timer1.Stop()
                     Dim canale_tara As Byte
                     canale_tara = 1
@@ -500,21 +500,21 @@ Partial Public Class FrmJBOX
                         End If
                         canale_tara += 1
                     Loop
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 31 ' default cella 
+                Case Is = TARA_DEFAULT ' default cella 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
                     End If
                     ' The result is not checked, and polling resumes in either case.
                     TaraDefault(SerialPort1, Timer2)
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 8
+                Case Is = DISCONNECT_OPERATION
                     ' Eight spaces clear each display. This case neither stops Timer1 nor resets
                     ' the flag, so it repeats on every tick until the flag is changed elsewhere.
                     Peso1.Text = "        "
@@ -527,7 +527,7 @@ Partial Public Class FrmJBOX
                     Peso8.Text = "        "
                     PesoTotale.Text = "        "
 
-                Case Is = 16 '  modifica protocollo trasmissione
+                Case Is = SET_PROTOCOLLO '  modifica protocollo trasmissione
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -536,7 +536,7 @@ Partial Public Class FrmJBOX
                         MsgBox(SetProtoc_OK, MsgBoxStyle.Information, SetProtoc)
                         ' Protocols 1 and 3 force BaudCom2 to index 1 before the baud list is
                         ' rebuilt.
-                        If Protoc = 1 Or Protoc = 3 Then
+                        If Protoc = DEVICENET Or Protoc = CANOPEN Then
                             BaudCom2 = 1
                         End If
                         Init_combo_BaudRate()
@@ -548,11 +548,11 @@ Partial Public Class FrmJBOX
                         End If
                     End If
                     Config.Color_Protocoll()
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 28 '  modifica dimensions
+                Case Is = SET_DIMENSIONI '  modifica dimensions
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -568,10 +568,10 @@ Partial Public Class FrmJBOX
                     Do While timeout_com <> 0
                         Application.DoEvents()
                     Loop
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 29 '  modifica compatibilita'
+                Case Is = SET_COMPATIB '  modifica compatibilita'
                     Timer1.Stop()
                     Indice_compat = ComboBoxCmp.SelectedIndex
                     If SerialPort1.IsOpen = False Then
@@ -595,10 +595,10 @@ Partial Public Class FrmJBOX
 
                         Application.DoEvents()
                     Loop
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 18 '  modifica baudrate
+                Case Is = SET_BAUD '  modifica baudrate
                     Timer1.Stop()
                     Dim Indice_baud As Byte
                     Indice_baud = ComboBaud.SelectedIndex
@@ -612,10 +612,10 @@ Partial Public Class FrmJBOX
                         ' form does not show an unsaved value.
                         ComboBaud.SelectedIndex = BaudCom2
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 30 '  modifica formato trasmissione
+                Case Is = SET_FORMATO '  modifica formato trasmissione
                     Timer1.Stop()
                     Indice_format = ComboFormat.SelectedIndex
                     If SerialPort1.IsOpen = False Then
@@ -627,10 +627,10 @@ Partial Public Class FrmJBOX
                         ' On failure the combo returns to the device's current format index.
                         ComboFormat.SelectedIndex = FormatoCom2
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 19 '  modifica indirizzo 
+                Case Is = SET_ADDRESS '  modifica indirizzo 
                     Timer1.Stop()
                     Indirizzo = TextBoxAddr.Text
                     If SerialPort1.IsOpen = False Then
@@ -644,10 +644,10 @@ Partial Public Class FrmJBOX
                     Else
                         TextBoxAddr.Text = Indirizzo_Read
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 20 '  importa dati da file
+                Case Is = LOAD_CONFIGURATION '  importa dati da file
                     Timer1.Stop()
                     Dim Indice_Rate_File As Byte
                     Dim Indice_Filter_File As Byte
@@ -675,7 +675,7 @@ Partial Public Class FrmJBOX
                                             val_div_Read = val_div
                                         Else
                                             MsgBox(Not_SetDiv, MsgBoxStyle.Critical, Testo_Load)
-                                            flag_operazione = 0
+                                            flag_operazione = LEGGI_PESO
                                             Timer1.Start()
                                             Exit Select
                                         End If
@@ -723,7 +723,7 @@ Partial Public Class FrmJBOX
                                         ' within NumCanali.
                                         If Val(TextCapac1.Text) > 0 And Val(TextmVFS1.Text) > 0 Then
                                             If Taratura_sheet(1) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  1", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 1 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -736,7 +736,7 @@ Partial Public Class FrmJBOX
                                         TextZero2.Text = variabile(2)
                                         If NumCanali > 1 And Val(TextCapac2.Text) > 0 And Val(TextmVFS2.Text) > 0 Then
                                             If Taratura_sheet(2) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  2", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 2 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -749,7 +749,7 @@ Partial Public Class FrmJBOX
                                         TextZero3.Text = variabile(2)
                                         If NumCanali > 2 And Val(TextCapac3.Text) > 0 And Val(TextmVFS3.Text) > 0 Then
                                             If Taratura_sheet(3) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  3", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 3 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -762,7 +762,7 @@ Partial Public Class FrmJBOX
                                         TextZero4.Text = variabile(2)
                                         If NumCanali > 3 And Val(TextCapac4.Text) > 0 And Val(TextmVFS4.Text) > 0 Then
                                             If Taratura_sheet(4) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  4", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 4 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -775,7 +775,7 @@ Partial Public Class FrmJBOX
                                         TextZero5.Text = variabile(2)
                                         If NumCanali > 4 And Val(TextCapac5.Text) > 0 And Val(TextmVFS5.Text) > 0 Then
                                             If Taratura_sheet(5) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  5", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 5 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -788,7 +788,7 @@ Partial Public Class FrmJBOX
                                         TextZero6.Text = variabile(2)
                                         If NumCanali > 5 And Val(TextCapac6.Text) > 0 And Val(TextmVFS6.Text) > 0 Then
                                             If Taratura_sheet(6) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  6", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 6 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -801,7 +801,7 @@ Partial Public Class FrmJBOX
                                         TextZero7.Text = variabile(2)
                                         If NumCanali > 6 And Val(TextCapac7.Text) > 0 And Val(TextmVFS7.Text) > 0 Then
                                             If Taratura_sheet(7) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  7", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 7 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -814,7 +814,7 @@ Partial Public Class FrmJBOX
                                         TextZero8.Text = variabile(2)
                                         If NumCanali > 7 And Val(TextCapac8.Text) > 0 And Val(TextmVFS8.Text) > 0 Then
                                             If Taratura_sheet(8) = False Then
-                                                If Lingua = 1 Then
+                                                If Lingua = POLACCO Then
                                                     MsgBox("Błąd: Nie można zapisać kalibracji kanałów  8", MsgBoxStyle.Critical, Testo_Load)
                                                 Else
                                                     MsgBox("Error: Calibration channels 8 can not be saved", MsgBoxStyle.Critical, Testo_Load)
@@ -877,10 +877,10 @@ Partial Public Class FrmJBOX
                         Loop
                     End Using
 
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 21 '  salva dati su file
+                Case Is = SAVE_TO_FILE '  salva dati su file
                     Timer1.Stop()
                     Dim testo As String
                     ' The file is created or overwritten, never appended.
@@ -916,19 +916,19 @@ Partial Public Class FrmJBOX
                     DataFile.Close()
 
                     MsgBox(File_Saved, MsgBoxStyle.Information, Save_toFile)
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
 
-                Case Is = 15 ' go to boot
+                Case Is = ENTER_BOOT ' go to boot
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
                     End If
                     If Go_Boot(SerialPort1, Timer2) = True Then
-                        ' 99 is a case that does nothing, so further ticks stay idle while the
-                        ' device switches to boot mode.
-                        flag_operazione = 99 ' annulla timeout comunicazione
+                        ' NO_OPERATION is a case that does nothing, so further ticks stay idle while
+                        ' the device switches to boot mode.
+                        flag_operazione = NO_OPERATION ' annulla timeout comunicazione
                         Application.DoEvents()
 
                         If SerialPort1.IsOpen = True Then
@@ -957,11 +957,11 @@ Partial Public Class FrmJBOX
                             Me.Close()
                         End If
                     Else
-                        flag_operazione = 0
+                        flag_operazione = LEGGI_PESO
                         Timer1.Start()
                     End If
 
-                Case Is = 10 ' salva dati su memoria flash e programma 
+                Case Is = EXIT_AND_SAVE ' salva dati su memoria flash e programma 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -969,7 +969,7 @@ Partial Public Class FrmJBOX
                     If Save_Dati(SerialPort1, Timer2) = True Then
                         ' After a save to flash the port is released, and the form waits 5
                         ' timeout_com units before returning to port selection.
-                        flag_operazione = 99 ' annulla timeout comunicazione
+                        flag_operazione = NO_OPERATION ' annulla timeout comunicazione
                         Application.DoEvents()
                         SerialPort1.Close()
                         Timer1.Stop()
@@ -985,11 +985,11 @@ Partial Public Class FrmJBOX
                         SelectCom.Focus()
                         Me.Close()
                     Else
-                        flag_operazione = 0
+                        flag_operazione = LEGGI_PESO
                         Timer1.Start()
                     End If
 
-                Case Is = 14 ' salva dati 
+                Case Is = SAVE_AND_END ' salva dati 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -1017,10 +1017,10 @@ Partial Public Class FrmJBOX
                         Init_Valori()
 
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 22  ' salva baudrate 
+                Case Is = SAVE_ZERO_SPAN  ' salva baudrate 
                     Timer1.Stop()
                     If SerialPort1.IsOpen = False Then
                         SerialPort1.Open()
@@ -1029,10 +1029,10 @@ Partial Public Class FrmJBOX
                     If Save_Dati(SerialPort1, Timer2) = True Then
                         Set_Baud_Layer()
                     End If
-                    flag_operazione = 0
+                    flag_operazione = LEGGI_PESO
                     Timer1.Start()
 
-                Case Is = 9 ' disconnetti 
+                Case Is = EXIT_WITHOUT_SAVE ' disconnetti 
                     ' Disconnect releases the port and both timers before returning to port
                     ' selection.
                     Application.DoEvents()
@@ -1045,20 +1045,20 @@ Partial Public Class FrmJBOX
                     SelectCom.Focus()
                     Me.Close()
 
-                ' Cases 6, 17, 26 and 99 do nothing on a tick. While one of them is set, polling
-                ' is paused and the timer keeps running.
+                ' Cases 6, 17, 26 and NO_OPERATION do nothing on a tick. While one of them is set,
+                ' polling is paused and the timer keeps running.
                 Case Is = 6 ' calibrazione automatica fondoscala senza carico
 
                 Case Is = 17 ' calibrazione automatica zero
 
                 Case Is = 26 ' lettura dati da flash
 
-                Case Is = 99 ' attesa fine programmazione flash
+                Case Is = NO_OPERATION ' attesa fine programmazione flash
             End Select
 
         Catch ex As Exception
             ' Any exception not handled inside ends the request, is shown, and restarts polling.
-            flag_operazione = 0
+            flag_operazione = LEGGI_PESO
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Timer1.Start()
         End Try

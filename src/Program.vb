@@ -14,7 +14,7 @@ Public Class Program
         ''''CONFIGURAZIONE PORTA
 
         Try
-            Variabili.Baud_Rate = 115200
+            Variabili.Baud_Rate = BAUD_115200
             Variabili.NByte = 8
             Variabili.Parity = System.IO.Ports.Parity.None
             Variabili.StopBit = System.IO.Ports.StopBits.One
@@ -44,8 +44,8 @@ Public Class Program
 
     Sub Gest_Lingua()
 
-        ' Lingua = 1 selects Polish; any other value selects English.
-        If Variabili.Lingua = 1 Then
+        ' POLACCO selects Polish; any other value selects English.
+        If Variabili.Lingua = POLACCO Then
             ' in polacco
             Variabili.Testo_NO_File = "Nie wybrano pliku"
             Variabili.Testo_cancella = "Kasowanie"
@@ -1091,7 +1091,7 @@ Rilegge:
 
             Timer1.Stop()
 
-            Variabili.flag_operazione = 99
+            Variabili.flag_operazione = NO_OPERATION
             Application.DoEvents()
 
             ' The port is closed before this form closes, so it is not left open.

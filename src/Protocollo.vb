@@ -75,7 +75,7 @@ Module Protocollo
             ' A timeout, a garbled reply or a closed port counts as a failed attempt.
             If (Tentativi > 5) Then
                 If Avvisa Then MsgBox(If(PortSerial.IsOpen, Testo_ErrCom, Testo_ErrPort), MsgBoxStyle.Critical)
-                Variabili.flag_operazione = 0
+                Variabili.flag_operazione = LEGGI_PESO
                 Return Nothing
             End If
             Tentativi += 1

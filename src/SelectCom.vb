@@ -44,7 +44,8 @@ Public Class SelectCom
         Variabili.Parity = System.IO.Ports.Parity.None
         Variabili.StopBit = System.IO.Ports.StopBits.One
         Variabili.Hand_Shake = System.IO.Ports.Handshake.None
-        ' No request left from the last window (Exit leaves 9) may run while FrmJBOX loads.
+        ' No request left from the last window (Exit leaves EXIT_WITHOUT_SAVE) may run while FrmJBOX
+        ' loads.
         Variabili.flag_operazione = NO_OPERATION
 
         Me.Hide()

@@ -38,7 +38,7 @@ Public Class Errori
                        Pannello(f)
                        f.TextChannel.Text = "9"
                        f.SetChButton.PerformClick()
-                       Aspetta(Function() flag_operazione = 0)
+                       Aspetta(Function() flag_operazione = LEGGI_PESO)
                        Assert.DoesNotContain(SaveCh_OK, Messaggi)
                        f.EnableButton.PerformClick()
                        Assert.Equal(" 4", f.TextChannel.Text)

@@ -186,7 +186,7 @@ Public Class Lavori
                        FileScelto = corto
                        Dim visti = Messaggi.Count
                        f.LoadButton.PerformClick()
-                       Aspetta(Function() flag_operazione = 0 And Messaggi.Count > visti)
+                       Aspetta(Function() flag_operazione = LEGGI_PESO And Messaggi.Count > visti)
                    End Sub)
             Assert.Equal({" 4", "1000;2;0;"}, File.ReadAllLines(cfg).Take(2))
         End Using
