@@ -150,10 +150,10 @@ Partial Public Class FrmJBOX
                 Variabili.Num_Programma = 35001
                 ' The full six-character match takes the release from the last three characters of
                 ' the whole version text, e.g. a text ending in "012" gives 12. A non-numeric
-                ' ending makes CType throw and jumps to the Catch, skipping all the list filling
+                ' ending makes the conversion throw and jumps to the Catch, skipping all the list filling
                 ' below.
                 If String.Compare(PDT00, 0, P35001, 0, 6) = 0 Then
-                    Variabili.Num_Release = CType(Variabili.Versione_text.Substring(Variabili.Versione_text.Length - 3), Integer)
+                    Variabili.Num_Release = Variabili.Versione_text.Substring(Variabili.Versione_text.Length - 3)
                     Compatibilita.Visible = True
                     ComboBoxCmp.Visible = True
                     SetPDT404.Visible = True

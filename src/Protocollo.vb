@@ -160,7 +160,7 @@ Module Protocollo
     Public Function Leggi_Mem(ByRef PortSerial As SerialPort, ByRef Tempo As System.Windows.Forms.Timer) As String
         Dim Dati As String = Scambia(PortSerial, Tempo, "R4", True, False)
         If Dati Is Nothing Then Return ""
-        Return CStr(Hex_To_Dec(Dati))
+        Return Hex_To_Dec(Dati)
     End Function
 
     ' Fills Peso_Rx with the text of each channel in the mode of flag_leggi_dati.
